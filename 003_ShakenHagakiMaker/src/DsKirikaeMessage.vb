@@ -1,0 +1,2 @@
+Partial Class DsKirikaeMessage
+End Class
