@@ -49,7 +49,7 @@ Public Class CodeItems(Of T As CodeItem)
         Return Me.Find(Function(item) item.Cd = cd)
     End Function
 
-    Friend Overloads Function Add(item As T, cd As Integer, name As String) As T
+    Public Overloads Function Add(item As T, cd As Integer, name As String) As T
         item.Cd = cd
         item.Name = name
         MyBase.Add(item)

@@ -1,0 +1,6 @@
+''' <summary>
+''' ボタン
+''' </summary>
+Public Class CsButton
+    Inherits Button
+End Class

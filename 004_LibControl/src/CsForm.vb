@@ -1,0 +1,6 @@
+''' <summary>
+''' 画面の基底フォーム。設定画面やダイアログはこのクラスを継承します。
+''' </summary>
+Public Class CsForm
+    Inherits Form
+End Class

@@ -1,0 +1,6 @@
+''' <summary>
+''' ラベル
+''' </summary>
+Public Class CsLabel
+    Inherits Label
+End Class

@@ -1,0 +1,6 @@
+''' <summary>
+''' リストボックス
+''' </summary>
+Public Class CsListBox
+    Inherits ListBox
+End Class
