@@ -7,8 +7,7 @@ bash scripts/install.sh || exit 1
 dotnet build ShakenHagakiMaker.slnx -nologo -v q -clp:ErrorsOnly || exit 1
 . scripts/xvfb.sh
 log=$(mktemp)
-mono ~/.nuget/packages/xunit.runner.console/2.9.3/tools/net472/xunit.console.exe \
-  tests/bin/Debug/net48/Tests.dll -parallel none -noshadow "$@" 2>&1 | tee "$log"
+mono tests/bin/Debug/net48/xunit.console.exe tests/bin/Debug/net48/Tests.dll -parallel none -noshadow "$@" 2>&1 | tee "$log"
 rc=$?
 total=$(grep -oP 'Total: \K[0-9]+' "$log" | tail -1); failed=$(grep -oP 'Failed: \K[0-9]+' "$log" | tail -1)
 errors=$(grep -oP 'Errors: \K[0-9]+' "$log" | tail -1)

@@ -29,6 +29,8 @@ Partial Public Class FrmNaviSetting
     <System.Diagnostics.DebuggerNonUserCode()> _
     Public Sub New()
         InitializeComponent()
+        ' The thumbnails are shown at the size of their picture box.
+        TEMPLATE_IMAGE_SIZE = picNaiyoTemplate.Size
     End Sub
 
     'フォームがコンポーネントの一覧をクリーンアップするために dispose をオーバーライドします。
