@@ -77,6 +77,7 @@ Public Class DataStepTests
         Using frm As FrmNaviSelectData = ReadThroughForm()
             frm.dgvTok.Rows(1).Cells(frm.colIsPrint.Index).Value = False
             Dim printed As String = PrintThroughForm(frm)
+            Assert.Equal(2, Regex.Matches(printed, "=== page ").Count)
             Assert.Equal(1, Regex.Matches(printed, "品川500あ1001").Count)
             Assert.DoesNotContain("品川500あ1002", printed)
             Assert.Equal(1, Regex.Matches(printed, "品川500あ1003").Count)
