@@ -14,8 +14,6 @@ Imports Xunit
 ''' the printed page (hidden controls are not on it).
 ''' </summary>
 Public Class ContentReportTests
-    Private Shared ReadOnly RowNames As String() = {"Label5", "Label6", "txtShakenKigen", "txtJibaisekiKigen"}
-
     ''' <summary>Car03 has no check-up title box on its design.</summary>
     <Theory>
     <InlineData("RptNaiyoAnnai", True)>
@@ -56,10 +54,10 @@ Public Class ContentReportTests
 
     ''' <summary>Rows 1, 3, 5 take the first colour and rows 2, 4, 6 the second.</summary>
     <Theory>
-    <InlineData("RptNaiyoTmpCar01", 10102, &H913A, &H8FC31F, &H913A)>
+    <InlineData("RptNaiyoTmpCar01", 10102, &H00913A, &H8FC31F, &H00913A)>
     <InlineData("RptNaiyoTmpCar02", 10203, &HEA5504, &HF18D00, &HEA5504)>
     <InlineData("RptNaiyoTmpCar03", 10304, &HB31219, &HB31219, &H5C372C)>
-    <InlineData("RptNaiyoTmpBike01", 20101, &H171C61, &H36EB8, &H171C61)>
+    <InlineData("RptNaiyoTmpBike01", 20101, &H171C61, &H036EB8, &H171C61)>
     <InlineData("RptNaiyoTmpBike02", 20203, &HEA5504, &HF18D00, &HEA5504)>
     Public Sub RowColoursFollowTheTemplateCd(rptName As String, cd As Integer, row1 As Integer, row2 As Integer, border1 As Integer)
         Dim page As Page = RunReport(rptName, NewSetting(cd))
@@ -70,6 +68,7 @@ Public Class ContentReportTests
         Assert.Equal(border1, Rgb(page("shpRowBorder1").LineColor))
     End Sub
 
+    ''' <summary>Check-up cards drop the inspection and insurance expiry rows; each date shown keeps its own label.</summary>
     <Theory>
     <InlineData("RptNaiyoAnnai")>
     <InlineData("RptNaiyoTmpCar01")>
@@ -77,21 +76,28 @@ Public Class ContentReportTests
     <InlineData("RptNaiyoTmpCar03")>
     <InlineData("RptNaiyoTmpBike01")>
     <InlineData("RptNaiyoTmpBike02")>
-    Public Sub TenkenHidesRowsFiveAndSix(rptName As String)
-        Dim tenken As Page = RunReport(rptName, NewSetting(0), HagakiKbnType.Tenken)
-        Dim shaken As Page = RunReport(rptName, NewSetting(0), HagakiKbnType.Shaken)
-        Dim dm As Page = RunReport(rptName, NewSetting(0), HagakiKbnType.DM)
-        For Each name As String In RowNames
-            Assert.Null(tenken(name))
-            Assert.NotNull(shaken(name))
-            Assert.NotNull(dm(name))
+    Public Sub TenkenHidesTheExpiryRows(rptName As String)
+        For Each kbn As HagakiKbnType In HagakiKbnType.Items
+            Dim page As Page = RunReport(rptName, NewSetting(0), kbn)
+            Dim shown As Boolean = kbn IsNot HagakiKbnType.Tenken
+            Assert.Equal("初年度登録年月日", LabelBeside(page, "txtShonendoTorokuDate"))
+            Assert.Equal(If(shown, "車検満了日", Nothing), LabelBeside(page, "txtShakenKigen"))
+            Assert.Equal(If(shown, "自賠責保険満了日", Nothing), LabelBeside(page, "txtJibaisekiKigen"))
+            Dim labels = page.Items.Select(Function(item) item.Text)
+            Assert.Equal(shown, labels.Contains("車検満了日"))
+            Assert.Equal(shown, labels.Contains("自賠責保険満了日"))
+            If rptName <> "RptNaiyoAnnai" Then
+                Assert.Equal(shown, page("shpRowTitle5") IsNot Nothing AndAlso page("shpRowBorder6") IsNot Nothing)
+            End If
         Next
-        Assert.NotNull(tenken("txtShataiNo"))
-        If rptName <> "RptNaiyoAnnai" Then
-            Assert.Null(tenken("shpRowTitle6"))
-            Assert.NotNull(shaken("shpRowTitle6"))
-        End If
     End Sub
+
+    ''' <summary>The text of the label on the same row as the box, or Nothing when the box is hidden.</summary>
+    Private Shared Function LabelBeside(page As Page, boxName As String) As String
+        Dim box As PageItem = page(boxName)
+        If box Is Nothing Then Return Nothing
+        Return page.Items.Single(Function(item) item.Kind = "Label" AndAlso Math.Abs(item.Top - box.Top) < 0.01F).Text
+    End Function
 
     <Theory>
     <InlineData("RptNaiyoTmpCar01")>

@@ -668,12 +668,12 @@ Public Class RptNaiyoAnnai
         Me.Label3.Height = 0.2362205!
         Me.Label3.Top = 3.110236!
 
-        Me.Label4.Height = 0.2362205!
-        Me.Label4.Top = 3.385827!
+        Me.Label6.Height = 0.2362205!
+        Me.Label6.Top = 3.385827!
 
         '初年度登録年月日をテーブルから編集したため、項目を廃止
         Me.Label5.Visible = False
-        Me.Label6.Visible = False
+        Me.Label4.Visible = False
 
 
         Me.txtKishu.Height = 0.2362205!

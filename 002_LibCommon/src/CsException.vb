@@ -6,7 +6,7 @@ Public Class UserException
     Inherits Exception
 
     Public Sub New(msg As String, ParamArray args As Object())
-        MyBase.New(String.Format(msg, args))
+        MyBase.New(MsgBox.Format(msg, args))
     End Sub
 End Class
 End Namespace

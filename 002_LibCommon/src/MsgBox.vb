@@ -2,7 +2,7 @@ Imports System.Windows.Forms
 
 ''' <summary>
 ''' The program's message boxes, titled with the product name. A message may hold {0} and the
-''' like, filled from args.
+''' like, filled from args; without args it is shown as it is.
 ''' </summary>
 Public Class MsgBox
     Public Shared Sub ShowErr(msg As String)
@@ -10,12 +10,16 @@ Public Class MsgBox
     End Sub
 
     Public Shared Sub ShowExclamation(msg As String, ParamArray args As Object())
-        MessageBox.Show(String.Format(msg, args), Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+        MessageBox.Show(Format(msg, args), Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
     End Sub
 
     Public Shared Sub ShowInfomation(msg As String, ParamArray args As Object())
-        MessageBox.Show(String.Format(msg, args), Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Information)
+        MessageBox.Show(Format(msg, args), Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Information)
     End Sub
+
+    Friend Shared Function Format(msg As String, args As Object()) As String
+        Return If(args.Length = 0, msg, String.Format(msg, args))
+    End Function
 
     Public Shared Function ShowQuestion(msg As String) As DialogResult
         Return MessageBox.Show(msg, Application.ProductName, MessageBoxButtons.YesNo, MessageBoxIcon.Question)
