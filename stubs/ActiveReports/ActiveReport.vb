@@ -31,10 +31,10 @@ Namespace DataDynamics.ActiveReports
         Public Property MasterReport As Boolean
         Public Property PrintWidth As Single
         ''' <summary>The pages of the last Run.</summary>
-        Public Property Document As New Document.Document
+        Public ReadOnly Property Document As New Document.Document
 
         Public Sub Run()
-            Me.Document = New Document.Document
+            _Document = New Document.Document
             RaiseEvent ReportStart(Me, EventArgs.Empty)
             RaiseEvent DataInitialize(Me, EventArgs.Empty)
 
