@@ -351,9 +351,9 @@ Partial Public Class FrmNaviSetting
                 End If
             End If
 
-            ' Visible is false when a parent container is hidden, so a path on a part hidden for
-            ' this layout in Initialize is not validated.
-            If txtImageNaiyoDmPath.Enabled AndAlso txtImageNaiyoDmPath.Visible Then
+            ' A path on a part hidden for this layout in Initialize is not validated. The layout is
+            ' tested as Initialize tests it, since Visible is also false on any unselected tab.
+            If txtImageNaiyoDmPath.Enabled AndAlso Setting.User.Instance.Layout.HagakiKbn = LibCommon.Constant.HagakiKbnType.DM Then
                 If String.IsNullOrEmpty(txtImageNaiyoDmPath.Text) = False Then
                     If txtImageNaiyoDmPath.Text.IndexOfAny(System.IO.Path.GetInvalidPathChars()) <> -1 Then
                         LibCommon.MsgBox.ShowExclamation(MsgText.Default.ErrPathInvalid, "内容面全体画像")
@@ -377,7 +377,7 @@ Partial Public Class FrmNaviSetting
                 End If
             End If
 
-            If txtImageNaiyoMsgPath.Enabled AndAlso txtImageNaiyoMsgPath.Visible Then
+            If txtImageNaiyoMsgPath.Enabled AndAlso Setting.User.Instance.Layout.HagakiKbn <> LibCommon.Constant.HagakiKbnType.DM Then
                 If String.IsNullOrEmpty(txtImageNaiyoMsgPath.Text) = False Then
                     If txtImageNaiyoMsgPath.Text.IndexOfAny(System.IO.Path.GetInvalidPathChars()) <> -1 Then
                         LibCommon.MsgBox.ShowExclamation(MsgText.Default.ErrPathInvalid, "内容面画像")
