@@ -243,8 +243,6 @@ Public Class SettingStepTests
     ''' </summary>
     <Theory>
     <InlineData(1, 0, "Jisha", "", "ErrSelect", "自社欄画像", "tpPrint1", "txtImageJishaPath")>
-    <InlineData(1, 0, "Jisha", "<bad>", "ErrPathInvalid", "自社欄画像", "tpPrint1", "txtImageJishaPath",
-        Skip:="Mono's one invalid path character is NUL, which its TextBox drops")>
     <InlineData(1, 0, "Jisha", "<missing>", "ErrExistFile", "自社欄画像", "tpPrint1", "cmdImageJisha")>
     <InlineData(1, 2, "Jisha Secret", "a.txt", "ErrPathExtension", "自社欄画像", "tpPrint1", "txtImageJishaPath")>
     <InlineData(1, 2, "Secret Msg", "<missing>", "ErrExistFile", "宛名裏面画像", "tpPrint2", "cmdImageSecret")>
@@ -254,7 +252,7 @@ Public Class SettingStepTests
     <InlineData(0, 0, "Msg", "a.txt", Nothing, Nothing, Nothing, Nothing)>
     Public Sub NextChecksTheImagesInOrder(kindCd As Integer, directionCd As Integer, fields As String, value As String,
                                           message As String, item As String, tab As String, focused As String)
-        value = value.Replace("<bad>", "a" & Path.GetInvalidPathChars()(0) & ".png").Replace("<missing>", Path.Combine(Path.GetTempPath, Guid.NewGuid.ToString("N") & ".png"))
+        value = value.Replace("<missing>", Path.Combine(Path.GetTempPath, Guid.NewGuid.ToString("N") & ".png"))
         If fields.Contains("Msg") Then KirikaeMessage.Instance.FindByCd(1).ImageNaiyoPath = value
         Dim frm = Open(HagakiKbnType.Items.GetItem(kindCd), DirectionType.Items.GetItem(directionCd))
         frm.lstMsgNm.SelectedValue = 1
