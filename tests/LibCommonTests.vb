@@ -24,6 +24,7 @@ Public Class CalendarTests
     <InlineData("平成21年1月1日")>
     <InlineData("H21.01.01")>
     <InlineData("平成210101")>
+    <InlineData("平成2111")>
     Public Sub ToDateReadsEraForms(text As String)
         Assert.Equal(New Date(2009, 1, 1), Tool.Calendar.ToDate(text, True).Value)
     End Sub
@@ -134,6 +135,21 @@ Public Class SettingDataTests
         Dim layout = RoundTrip(New HagakiDesign.LayoutItem With {.HagakiKbn = HagakiKbnType.Tenken, .DirectionKbn = DirectionType.AcchakuYoko})
         Assert.Same(HagakiKbnType.Tenken, layout.HagakiKbn)
         Assert.Same(DirectionType.AcchakuYoko, layout.DirectionKbn)
+    End Sub
+
+    <Fact>
+    Public Sub ReportSettingWithItsTemplateCopiesAsBinary()
+        Dim list As New LibCommon.TemplateDesign.TemplateList
+        list.Load()
+        Dim setting As New ReportSetting With {.TemplateDesign = list.GetTemplateItem(10304), .KitteWakuKbn = KitteWakuKbn.Waku}
+        Dim formatter As New Runtime.Serialization.Formatters.Binary.BinaryFormatter
+        Using buffer As New MemoryStream
+            formatter.Serialize(buffer, setting)
+            buffer.Position = 0
+            Dim copy As ReportSetting = CType(formatter.Deserialize(buffer), ReportSetting)
+            Assert.Equal("RptNaiyoTmpCar03", copy.TemplateDesign.RptNmNaiyo)
+            Assert.Equal(KitteWakuKbn.Waku, copy.KitteWakuKbn)
+        End Using
     End Sub
 
     Private Shared Function RoundTrip(Of T)(value As T) As T

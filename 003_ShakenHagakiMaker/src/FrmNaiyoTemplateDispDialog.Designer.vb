@@ -9,6 +9,9 @@ Partial Public Class FrmNaiyoTemplateDispDialog
             If disposing AndAlso components IsNot Nothing Then
                 components.Dispose()
             End If
+            If disposing AndAlso PictureBox1.Image IsNot Nothing Then
+                PictureBox1.Image.Dispose()
+            End If
         Finally
             MyBase.Dispose(disposing)
         End Try

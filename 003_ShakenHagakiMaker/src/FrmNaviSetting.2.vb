@@ -209,8 +209,11 @@ Partial Public Class FrmNaviSetting
                 txtNaiyoTemplateName.Text = item.Name
                 ' The image list holds only the current thumbnail, so clear it before adding.
                 Me.ilNaiyoTemplate.Images.Clear()
-                Me.ilNaiyoTemplate.Images.Add(Image.FromFile(Path.Combine(Constant.TemplateDesign.DIR, item.Thumbnail)))
-                Me.picNaiyoTemplate.Image = ilNaiyoTemplate.Images(0)
+                ' The image list keeps its own copy, so the file's image is disposed once it is read.
+                Using thumbnail As Image = Image.FromFile(Path.Combine(Constant.TemplateDesign.DIR, item.Thumbnail))
+                    Me.ilNaiyoTemplate.Images.Add(thumbnail)
+                    Me.picNaiyoTemplate.Image = ilNaiyoTemplate.Images(0)
+                End Using
             End If
         End Using
 

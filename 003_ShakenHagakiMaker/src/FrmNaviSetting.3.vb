@@ -216,8 +216,10 @@ Partial Public Class FrmNaviSetting
             txtNaiyoTemplateName.Text = t.Name
             'ImageListに画像を読み込ませてPictureBoxに表示
             ilNaiyoTemplate.Images.Clear()
-            ilNaiyoTemplate.Images.Add(Image.FromFile(System.IO.Path.Combine(LibCommon.Constant.TemplateDesign.DIR, t.Thumbnail)))
-            picNaiyoTemplate.Image = ilNaiyoTemplate.Images(0)
+            Using thumbnail As Image = Image.FromFile(System.IO.Path.Combine(LibCommon.Constant.TemplateDesign.DIR, t.Thumbnail))
+                ilNaiyoTemplate.Images.Add(thumbnail)
+                picNaiyoTemplate.Image = ilNaiyoTemplate.Images(0)
+            End Using
 
             ' A saved MessageCd of -1 leaves the list unselected rather than picking the "新規作成"
             ' row. UpdateSetting treats both states the same way.

@@ -5,6 +5,7 @@ Namespace Constant
 ''' The base of the code tables: a Cd and a Name, as ReportPaperType has them. Two items are equal
 ''' when their types and Cd agree, so an item read back from XML selects its list entry again.
 ''' </summary>
+<Serializable()> _
 Public MustInherit Class CodeItem
     Public Property Cd As Integer
     Public Property Name As String
@@ -58,6 +59,7 @@ Public Class CodeItems(Of T As CodeItem)
 End Class
 
 '画像の拡大・縮小方法 (Cd is the position in Items)
+<Serializable()> _
 Public Class ImageZoomType
     Inherits CodeItem
     Public Shared ReadOnly Items As New CodeItems(Of ImageZoomType)
@@ -67,6 +69,7 @@ Public Class ImageZoomType
 End Class
 
 '内容メッセージ画像の配置場所
+<Serializable()> _
 Public Class ImageNaiyoPositionType
     Inherits CodeItem
     Public Shared ReadOnly Items As New CodeItems(Of ImageNaiyoPositionType)
@@ -75,6 +78,7 @@ Public Class ImageNaiyoPositionType
 End Class
 
 '切手枠の表示
+<Serializable()> _
 Public Class KitteWakuKbn
     Inherits CodeItem
     Public Shared ReadOnly Items As New CodeItems(Of KitteWakuKbn)
@@ -84,6 +88,7 @@ Public Class KitteWakuKbn
 End Class
 
 '文字の位置合わせ
+<Serializable()> _
 Public Class HorizontalTextAlignType
     Inherits CodeItem
     Public Shared ReadOnly Items As New CodeItems(Of HorizontalTextAlignType)
@@ -93,6 +98,7 @@ Public Class HorizontalTextAlignType
 End Class
 
 'ハガキ区分
+<Serializable()> _
 Public Class HagakiKbnType
     Inherits CodeItem
     Public Shared ReadOnly Items As New CodeItems(Of HagakiKbnType)
@@ -102,6 +108,7 @@ Public Class HagakiKbnType
 End Class
 
 'ハガキの向き
+<Serializable()> _
 Public Class DirectionType
     Inherits CodeItem
     Public Shared ReadOnly Items As New CodeItems(Of DirectionType)

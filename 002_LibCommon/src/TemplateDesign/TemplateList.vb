@@ -4,6 +4,7 @@ Imports System.IO
 Imports System.Xml
 
 Namespace TemplateDesign
+<Serializable()> _
 Public Class TemplateItem
     ''' <summary>
     ''' Private, so code outside this class cannot create items. They come from the XML file.

@@ -172,7 +172,9 @@ Public Class Calendar
                     ' becomes "平成01/01/01".
                     iRet = iRet.Substring(0, 4) + "/" + iRet.Substring(4, 2) + "/" + iRet.Substring(6, 2)
                 ElseIf iRet.Length = 6 Then
-                    iRet = iRet.Substring(0, 4) + "/" + iRet.Substring(4, 2)
+                    ' Six characters are a two-character era name, a two-digit year and one digit
+                    ' each for month and day: "平成2111" becomes "平成21/1/1".
+                    iRet = iRet.Substring(0, 4) + "/" + iRet.Substring(4, 1) + "/" + iRet.Substring(5, 1)
                 ElseIf iRet.Length = 5 Then
                     ' Five characters are a two-character era name plus one digit each for year,
                     ' month and day: "平成122" becomes "平成1/2/2".

@@ -405,7 +405,7 @@ Public Class User
                     ' Maker, model, type, registration number and chassis number are each limited
                     ' to 20 bytes.
                     If Tool.Character.GetBytes(.Maker) > 20 Then
-                        lstErrMsg.Add(String.Format(MsgText.Default.ErrCreateRptDataOverLen, "メーカー", "20", "40"))
+                        lstErrMsg.Add(String.Format(MsgText.Default.ErrCreateRptDataOverLen, "メーカー", "10", "20"))
                     End If
                 End If
 
@@ -413,7 +413,7 @@ Public Class User
                 If Me._RelationTok.Shashu.SelectField > -1 Then
                     .Shashu = rowSource.Item(Me._RelationTok.Shashu.SelectField).ToString
                     If Tool.Character.GetBytes(.Shashu) > 20 Then
-                        lstErrMsg.Add(String.Format(MsgText.Default.ErrCreateRptDataOverLen, "車種", "20", "40"))
+                        lstErrMsg.Add(String.Format(MsgText.Default.ErrCreateRptDataOverLen, "車種", "10", "20"))
                     End If
                 End If
 
@@ -421,7 +421,7 @@ Public Class User
                 If Me._RelationTok.TypeName.SelectField > -1 Then
                     .TypeName = rowSource.Item(Me._RelationTok.TypeName.SelectField).ToString
                     If Tool.Character.GetBytes(.TypeName) > 20 Then
-                        lstErrMsg.Add(String.Format(MsgText.Default.ErrCreateRptDataOverLen, "タイプ名", "20", "40"))
+                        lstErrMsg.Add(String.Format(MsgText.Default.ErrCreateRptDataOverLen, "タイプ名", "10", "20"))
                     End If
                 End If
 
@@ -429,14 +429,14 @@ Public Class User
                 If Me._RelationTok.SharyoNo.SelectField > -1 Then
                     .SharyoNo = rowSource.Item(Me._RelationTok.SharyoNo.SelectField).ToString
                     If Tool.Character.GetBytes(.SharyoNo) > 20 Then
-                        lstErrMsg.Add(String.Format(MsgText.Default.ErrCreateRptDataOverLen, "車両番号", "20", "40"))
+                        lstErrMsg.Add(String.Format(MsgText.Default.ErrCreateRptDataOverLen, "車両番号", "10", "20"))
                     End If
                 End If
                 '車体番号
                 If Me._RelationTok.ShataiNo.SelectField > -1 Then
                     .ShataiNo = rowSource.Item(Me._RelationTok.ShataiNo.SelectField).ToString
                     If Tool.Character.GetBytes(.ShataiNo) > 20 Then
-                        lstErrMsg.Add(String.Format(MsgText.Default.ErrCreateRptDataOverLen, "車体番号", "20", "40"))
+                        lstErrMsg.Add(String.Format(MsgText.Default.ErrCreateRptDataOverLen, "車体番号", "10", "20"))
                     End If
                 End If
 
