@@ -1,10 +1,9 @@
 #!/bin/bash
-# Sourced: starts Xvfb on :99 when no display is set.
+# Sourced: starts Xvfb on a free display when no display is set.
 if [ -z "$DISPLAY" ]; then
-  export DISPLAY=:99
-  if [ ! -e /tmp/.X11-unix/X99 ]; then
-    Xvfb :99 -screen 0 1280x1024x24 >/dev/null 2>&1 &
-    sleep 2
-  fi
+  xvfb_fd=$(mktemp)
+  Xvfb -displayfd 3 -screen 0 1280x1024x24 3>"$xvfb_fd" >/dev/null 2>&1 &
+  for i in $(seq 100); do [ -s "$xvfb_fd" ] && break; sleep 0.1; done
+  export DISPLAY=:$(tr -d '\n' < "$xvfb_fd")
 fi
 export MONO_IOMAP=all
