@@ -567,16 +567,11 @@ Public Class RptNaiyoAnnai
 
         If ReportSetting.ImageNaiyoMsgPosition.Cd = Constant.ImageNaiyoPositionType.Left.Cd Then
             Dim control As DataDynamics.ActiveReports.ARControl
-            Dim questionX, questionY As Single
 
             ' Every control moves, hidden ones included, so they stay aligned if they are shown
             ' later.
             For Each control In Me.Detail.Controls
-                ' For example, txtKishu at Left 1.181102 moves to about 5.311.
-                questionX = control.Location.X + MovePosition
-                questionY = control.Location.Y
-
-                control.Location = New PointF(questionX, questionY)
+                control.Location = New PointF(control.Location.X + MovePosition, control.Location.Y)
             Next
         End If
 

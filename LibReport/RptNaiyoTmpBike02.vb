@@ -95,55 +95,55 @@ Public Class RptNaiyoTmpBike02
     End Sub
 
     Private Sub SetControlColor()
-        Dim titleColor2 As System.Drawing.Color
-        Dim namesColor2 As System.Drawing.Color
-        Dim namesColor3 As System.Drawing.Color
-        Dim lineColor2 As System.Drawing.Color
+        Dim titleColor As System.Drawing.Color
+        Dim rowColor1 As System.Drawing.Color
+        Dim rowColor2 As System.Drawing.Color
+        Dim lineColor As System.Drawing.Color
 
         ' Codes 20201, 20202 and 20203 pick the blue, green and orange sets. Any other code leaves
         ' all four colours as Color.Empty, and those are still applied below.
         If Me.ReportSetting.TemplateDesign.Cd = 20201 Then   '青
             'タイトル文字色に適用
-            titleColor2 = System.Drawing.Color.FromArgb(CType(CType(23, Byte), Integer), CType(CType(42, Byte), Integer), CType(CType(136, Byte), Integer))
+            titleColor = System.Drawing.Color.FromArgb(23, 42, 136)
             'タイトル線色に適用
-            lineColor2 = System.Drawing.Color.FromArgb(CType(CType(3, Byte), Integer), CType(CType(110, Byte), Integer), CType(CType(184, Byte), Integer))
+            lineColor = System.Drawing.Color.FromArgb(3, 110, 184)
 
             '背景とテンプレート枠色(1行目基準)
-            namesColor2 = titleColor2
-            namesColor3 = lineColor2
+            rowColor1 = titleColor
+            rowColor2 = lineColor
 
         ElseIf Me.ReportSetting.TemplateDesign.Cd = 20202 Then    '緑
             'タイトル文字色に適用
-            titleColor2 = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(145, Byte), Integer), CType(CType(58, Byte), Integer))
+            titleColor = System.Drawing.Color.FromArgb(0, 145, 58)
             'タイトル線色に適用
-            lineColor2 = System.Drawing.Color.FromArgb(CType(CType(143, Byte), Integer), CType(CType(195, Byte), Integer), CType(CType(31, Byte), Integer))
+            lineColor = System.Drawing.Color.FromArgb(143, 195, 31)
 
             '背景とテンプレート枠色(1行目基準)
-            namesColor2 = titleColor2
-            namesColor3 = lineColor2
+            rowColor1 = titleColor
+            rowColor2 = lineColor
 
         ElseIf Me.ReportSetting.TemplateDesign.Cd = 20203 Then    '橙
             'タイトル文字色に適用
-            titleColor2 = System.Drawing.Color.FromArgb(CType(CType(234, Byte), Integer), CType(CType(85, Byte), Integer), CType(CType(4, Byte), Integer))
+            titleColor = System.Drawing.Color.FromArgb(234, 85, 4)
             'タイトル線色に適用
-            lineColor2 = System.Drawing.Color.FromArgb(CType(CType(250, Byte), Integer), CType(CType(190, Byte), Integer), CType(CType(0, Byte), Integer))
+            lineColor = System.Drawing.Color.FromArgb(250, 190, 0)
 
             '背景とテンプレート枠色(1行目基準)
-            namesColor2 = titleColor2
+            rowColor1 = titleColor
             ' Orange uses its own colour for the even rows instead of reusing the title line
             ' colour.
-            namesColor3 = System.Drawing.Color.FromArgb(CType(CType(241, Byte), Integer), CType(CType(141, Byte), Integer), CType(CType(0, Byte), Integer))
+            rowColor2 = System.Drawing.Color.FromArgb(241, 141, 0)
         End If
 
         '文字色に適用
-        txtMsgTitle.ForeColor = titleColor2
-        txtMsgTenkenTitle.ForeColor = titleColor2
+        txtMsgTitle.ForeColor = titleColor
+        txtMsgTenkenTitle.ForeColor = titleColor
 
         'タイトル線色に適用
-        linMsgTitleTop.LineColor = lineColor2
-        linMsgTitleBottom.LineColor = lineColor2
-        linMsgTenkenTitleTop.LineColor = lineColor2
-        linMsgTenkenTitleBottom.LineColor = lineColor2
+        linMsgTitleTop.LineColor = lineColor
+        linMsgTitleBottom.LineColor = lineColor
+        linMsgTenkenTitleTop.LineColor = lineColor
+        linMsgTenkenTitleBottom.LineColor = lineColor
 
         Dim i As Integer
         ' Both arrays must list the rows in the same order, because box(i) and border(i) are
@@ -155,16 +155,16 @@ Public Class RptNaiyoTmpBike02
                                                          shpRowBorder3, shpRowBorder4, _
                                                          shpRowBorder5, shpRowBorder6}
 
-        ' Index 0, 2 and 4 (rows 1, 3 and 5) take namesColor2, and rows 2, 4 and 6 take
-        ' namesColor3. This keeps the alternating bands that DimGray and DarkGray give in the
+        ' Index 0, 2 and 4 (rows 1, 3 and 5) take rowColor1, and rows 2, 4 and 6 take
+        ' rowColor2. This keeps the alternating bands that DimGray and DarkGray give in the
         ' designer.
         For i = 0 To box.Length - 1
             If (i Mod 2 = 0) Then
-                box(i).BackColor = namesColor2
-                border(i).LineColor = namesColor2
+                box(i).BackColor = rowColor1
+                border(i).LineColor = rowColor1
             Else
-                box(i).BackColor = namesColor3
-                border(i).LineColor = namesColor3
+                box(i).BackColor = rowColor2
+                border(i).LineColor = rowColor2
             End If
         Next
     End Sub

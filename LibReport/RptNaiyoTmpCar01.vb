@@ -55,7 +55,6 @@ Public Class RptNaiyoTmpCar01
 
         'データが無い時は以降の処理は行わない
         If eArgs.EOF Then
-            ' At end of data nothing is read, so the Tok lookup below only runs for a live record.
             Exit Sub
         End If
 

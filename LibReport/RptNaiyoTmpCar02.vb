@@ -1,7 +1,6 @@
 Option Explicit On
 Imports LibCommon.Constant
 Imports DataDynamics.ActiveReports
-Imports DataDynamics.ActiveReports.Document
 
 Public Class RptNaiyoTmpCar02
     Inherits HagakiReportBase
@@ -70,16 +69,16 @@ Public Class RptNaiyoTmpCar02
 
             Dim row As LibCommon.Report.DsReport.TokRow = Me.ReportData.Tok.FindBySeqNo(SeqNo)
 
-            Dim strWk As String = String.Empty
-            strWk = row.Maker
+            Dim kishu As String = String.Empty
+            kishu = row.Maker
             ' A space is added only when text already precedes and the next part is not null. For
             ' example, Maker "A", Shashu "B" and a null TypeName give "A B".
-            If Not String.IsNullOrEmpty(strWk) AndAlso Not row.IsShashuNull Then strWk += " "
-            strWk += row.Shashu
-            If Not String.IsNullOrEmpty(strWk) AndAlso Not row.IsTypeNameNull Then strWk += " "
-            strWk += row.TypeName
+            If Not String.IsNullOrEmpty(kishu) AndAlso Not row.IsShashuNull Then kishu += " "
+            kishu += row.Shashu
+            If Not String.IsNullOrEmpty(kishu) AndAlso Not row.IsTypeNameNull Then kishu += " "
+            kishu += row.TypeName
             '機種名
-            Fields("Kishu").Value = strWk
+            Fields("Kishu").Value = kishu
             '車両No.
             Fields("SharyoNo").Value = row.SharyoNo
             '車体No.
@@ -148,7 +147,7 @@ Public Class RptNaiyoTmpCar02
         Dim shpTitleRows As Shape() = {Me.shpRowTitle1, Me.shpRowTitle2, Me.shpRowTitle3, Me.shpRowTitle4, Me.shpRowTitle5, Me.shpRowTitle6}
         Dim shpBorderRows As Shape() = {Me.shpRowBorder1, Me.shpRowBorder2, Me.shpRowBorder3, Me.shpRowBorder4, Me.shpRowBorder5, Me.shpRowBorder6}
 
-        For i = 0 To shpTitleRows.Length - 1 Step +1
+        For i = 0 To shpTitleRows.Length - 1
             ' Rows 1, 3 and 5 (even indexes) take colorSub and rows 2, 4 and 6 take colorStrip, so
             ' the title fill and its border always share one colour.
             If i Mod 2 = 0 Then

@@ -1,4 +1,3 @@
-Imports LibControl
 Imports LibCommon
 
 ''' <summary>
@@ -520,7 +519,6 @@ Public Class RptNaiyoTmpCar03
     ''' <summary>レイアウト作成用ImageReportクラスを生成する時のReportName</summary>
     Public Overrides ReadOnly Property ImageReportName() As String
         Get
-            ' The name comes from another report type, so renaming that type changes this value.
             Return GetType(RptNaiyoA6Tate).Name
         End Get
     End Property
@@ -583,20 +581,20 @@ Public Class RptNaiyoTmpCar03
         Dim row As LibCommon.Report.DsReport.TokRow = ReportData.Tok.FindBySeqNo(SeqNo)
 
         ' 車種(メーカー+車種+機種)
-        Dim shashu As String = String.Empty
+        Dim kishu As String = String.Empty
         ' Parts are joined with single spaces, and a space is added only after a non-empty prefix.
         ' For example, Maker "X", Shashu "Y" and TypeName "Z" give "X Y Z", and an empty Maker
         ' gives "Y Z".
-        shashu = row.Maker
-        If Not String.IsNullOrEmpty(shashu) AndAlso Not row.IsShashuNull Then
-            shashu += " "
+        kishu = row.Maker
+        If Not String.IsNullOrEmpty(kishu) AndAlso Not row.IsShashuNull Then
+            kishu += " "
         End If
-        shashu += row.Shashu
-        If Not String.IsNullOrEmpty(shashu) AndAlso Not row.IsTypeNameNull Then
-            shashu += " "
+        kishu += row.Shashu
+        If Not String.IsNullOrEmpty(kishu) AndAlso Not row.IsTypeNameNull Then
+            kishu += " "
         End If
-        shashu += row.TypeName
-        Fields("Kishu").Value = shashu
+        kishu += row.TypeName
+        Fields("Kishu").Value = kishu
 
         Fields("SharyoNo").Value = row.SharyoNo
         Fields("ShataiNo").Value = row.ShataiNo
