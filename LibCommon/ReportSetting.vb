@@ -1,10 +1,6 @@
 Imports LibCommon.Constant
 Imports LibCommon.TemplateDesign
 
-''' <summary>
-''' String properties here start as Nothing, not String.Empty as in TemplateItem, so check for
-''' Nothing before use. Enum properties start at their zero value.
-''' </summary>
 <Serializable()> _
 Public Class ReportSetting
 #Region "差出人情報"
@@ -47,10 +43,6 @@ Public Class ReportSetting
 #End Region
 
 #Region "メッセージ文情報"
-    ''' <summary>
-    ''' The code, name and texts are separate properties. Setting MessageCd does not update the
-    ''' others.
-    ''' </summary>
     Public Property MessageCd As Integer          'メッセージCD
     Public Property MessageName As String         'メッセージ名
     Public Property MessageTitle As String        'メッセージタイトル

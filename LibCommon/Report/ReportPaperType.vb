@@ -48,7 +48,7 @@ Public NotInheritable Class ReportPaperType
     ''' Private, so Items holds exactly the eight shared instances above. Passing Nothing for
     ''' paperSize gives an empty Size (0, 0).
     ''' </summary>
-    Private Sub New(cd As Integer, name As String, paperKind As PaperKind, paperSize As Size, landscape As [Boolean], mergeCount As Integer, mergeColCnt As Integer, mergeRowCont As Integer)
+    Private Sub New(cd As Integer, name As String, paperKind As PaperKind, paperSize As Size, landscape As [Boolean], mergeCount As Integer, mergeColCnt As Integer, mergeRowCnt As Integer)
         Me._cd = cd
         Me._name = name
         Me._paperKind = paperKind
@@ -56,7 +56,7 @@ Public NotInheritable Class ReportPaperType
         Me._landscape = landscape
         Me._mergeCount = mergeCount
         Me._mergeColCnt = mergeColCnt
-        Me._mergeRowCnt = mergeRowCont
+        Me._mergeRowCnt = mergeRowCnt
         Items.Add(Me)
     End Sub
 

@@ -34,9 +34,7 @@ Public Class TemplateList
         ' FileMode.Open throws if the XML file does not exist.
         Dim xmlSerializer As New XmlSerializer(GetType(TemplateList))
         Using fs As New FileStream(XMLPATH, FileMode.Open, FileAccess.Read)
-            Dim addrList As TemplateList = CType(xmlSerializer.Deserialize(fs), TemplateList)
-            MyBase.AddRange(addrList.ToArray)
-            fs.Close()
+            MyBase.AddRange(CType(xmlSerializer.Deserialize(fs), TemplateList))
         End Using
     End Sub
 

@@ -1,9 +1,6 @@
 Imports System.Text.RegularExpressions
 
 Namespace Tool
-''' <summary>
-''' All members are Shared and keep no state between calls.
-''' </summary>
 Public Class Calendar
 
     ''' <summary>
@@ -94,7 +91,7 @@ Public Class Calendar
 
         Else
 
-            Dim iRet As String = sTarget
+            Dim sRet As String = sTarget
             Dim ci As New System.Globalization.CultureInfo("ja-JP", True)
             Dim jpCalendar As New System.Globalization.JapaneseCalendar
             Dim dateFormat As System.Globalization.DateTimeFormatInfo = ci.DateTimeFormat
@@ -113,72 +110,72 @@ Public Class Calendar
             ' GetProperty returns Nothing when the runtime has no non-public property of this
             ' name. GetValue on it then throws a NullReferenceException, and nothing here catches
             ' it.
-            Dim eraNames1 = CType(pinfo1.GetValue(dateFormat, Nothing), String()) ' 名前の配列
+            Dim eraNames = CType(pinfo1.GetValue(dateFormat, Nothing), String()) ' 名前の配列
             Dim pinfo2 = tpinfo.GetProperty("AbbreviatedEnglishEraNames", System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.NonPublic)
             ' The loops below use one index into both arrays, so abbreviation i is taken to stand
             ' for full name i.
-            Dim eraNames2 = CType(pinfo2.GetValue(dateFormat, Nothing), String()) ' 名前の配列
+            Dim abbrevEraNames = CType(pinfo2.GetValue(dateFormat, Nothing), String()) ' 名前の配列
 
             '和暦年が変換可能な書式の場合
-            If Text.RegularExpressions.Regex.IsMatch(iRet, "[" & String.Join("|", eraNames1) & "]") Then
-            ElseIf Text.RegularExpressions.Regex.IsMatch(iRet, "[" & String.Join("|", eraNames2).ToUpper & "]") Then
-                ' Only the first abbreviation found is replaced, and Exit For ends the loop.
+            If Text.RegularExpressions.Regex.IsMatch(sRet, "[" & String.Join("|", eraNames) & "]") Then
+            ElseIf Text.RegularExpressions.Regex.IsMatch(sRet, "[" & String.Join("|", abbrevEraNames).ToUpper & "]") Then
+                ' Only the first abbreviation found is replaced.
                 ' Replace changes every occurrence of that abbreviation in the string. Upper case
                 ' is tried before lower case.
-                For i = 0 To eraNames2.Length - 1
-                    If iRet.Contains(eraNames2(i).ToUpper) = True Then
-                        iRet = iRet.Replace(eraNames2(i).ToUpper, eraNames1(i))
+                For i = 0 To abbrevEraNames.Length - 1
+                    If sRet.Contains(abbrevEraNames(i).ToUpper) = True Then
+                        sRet = sRet.Replace(abbrevEraNames(i).ToUpper, eraNames(i))
                         Exit For
                     End If
                 Next
-            ElseIf Text.RegularExpressions.Regex.IsMatch(iRet, "[" & String.Join("|", eraNames2).ToLower & "]") Then
-                For i = 0 To eraNames2.Length - 1
-                    If iRet.Contains(eraNames2(i).ToLower) = True Then
-                        iRet = iRet.Replace(eraNames2(i).ToLower, eraNames1(i))
+            ElseIf Text.RegularExpressions.Regex.IsMatch(sRet, "[" & String.Join("|", abbrevEraNames).ToLower & "]") Then
+                For i = 0 To abbrevEraNames.Length - 1
+                    If sRet.Contains(abbrevEraNames(i).ToLower) = True Then
+                        sRet = sRet.Replace(abbrevEraNames(i).ToLower, eraNames(i))
                         Exit For
                     End If
                 Next
             Else
                 ' No era name or abbreviation was found, so the last entry of the name list is put
                 ' in front. "01/04/04" is then read as year 01 of that era.
-                iRet = eraNames1(eraNames1.Length - 1) & iRet
+                sRet = eraNames(eraNames.Length - 1) & sRet
             End If
 
             '非常に簡易なもので「.」や「 」区切りが探せてしまう
-            For i = 0 To eraNames1.Length - 1
+            For i = 0 To eraNames.Length - 1
                 ' This must run before the separator replacements below. A dot or space right
                 ' after the era name is dropped here, so "平成.01/01/01" becomes "平成01/01/01". Left
                 ' in place, the dot would become a fourth slash-separated part and the space would
                 ' become "0".
-                If Text.RegularExpressions.Regex.IsMatch(iRet, eraNames1(i) & "{1}(\.|\s){1}") Then
-                    iRet = System.Text.RegularExpressions.Regex.Replace(iRet, eraNames1(i) & "{1}(\.|\s){1}", eraNames1(i))
+                If Text.RegularExpressions.Regex.IsMatch(sRet, eraNames(i) & "{1}(\.|\s){1}") Then
+                    sRet = System.Text.RegularExpressions.Regex.Replace(sRet, eraNames(i) & "{1}(\.|\s){1}", eraNames(i))
                     Exit For
                 End If
             Next
 
             '年月日をスラッシュへ置換
-            iRet = Text.RegularExpressions.Regex.Replace(iRet, "年|月", "/")
-            iRet = iRet.Replace("日", "")
-            iRet = iRet.Replace(".", "/")
-            iRet = iRet.Replace("-", "/")
+            sRet = Text.RegularExpressions.Regex.Replace(sRet, "年|月", "/")
+            sRet = sRet.Replace("日", "")
+            sRet = sRet.Replace(".", "/")
+            sRet = sRet.Replace("-", "/")
             ' Spaces become zeros so space-padded fields keep their width: "平成01/ 3/ 3" becomes
             ' "平成01/03/03".
-            iRet = iRet.Replace(" ", "0")
+            sRet = sRet.Replace(" ", "0")
 
             'スラッシュが無ければ設定
-            If iRet.IndexOf("/") = -1 Then
-                If iRet.Length = 8 Then
+            If sRet.IndexOf("/") = -1 Then
+                If sRet.Length = 8 Then
                     ' Eight characters are a two-character era name and six digits: "平成010101"
                     ' becomes "平成01/01/01".
-                    iRet = iRet.Substring(0, 4) + "/" + iRet.Substring(4, 2) + "/" + iRet.Substring(6, 2)
-                ElseIf iRet.Length = 6 Then
+                    sRet = sRet.Substring(0, 4) + "/" + sRet.Substring(4, 2) + "/" + sRet.Substring(6, 2)
+                ElseIf sRet.Length = 6 Then
                     ' Six characters are a two-character era name, a two-digit year and one digit
                     ' each for month and day: "平成2111" becomes "平成21/1/1".
-                    iRet = iRet.Substring(0, 4) + "/" + iRet.Substring(4, 1) + "/" + iRet.Substring(5, 1)
-                ElseIf iRet.Length = 5 Then
+                    sRet = sRet.Substring(0, 4) + "/" + sRet.Substring(4, 1) + "/" + sRet.Substring(5, 1)
+                ElseIf sRet.Length = 5 Then
                     ' Five characters are a two-character era name plus one digit each for year,
                     ' month and day: "平成122" becomes "平成1/2/2".
-                    iRet = iRet.Substring(0, 3) + "/" + iRet.Substring(3, 1) + "/" + iRet.Substring(4, 1)
+                    sRet = sRet.Substring(0, 3) + "/" + sRet.Substring(3, 1) + "/" + sRet.Substring(4, 1)
                 End If
             End If
 
@@ -186,8 +183,8 @@ Public Class Calendar
 
             ' A full "平成01/01/01" is exactly 10 characters and needs no padding; only shorter
             ' strings are split and padded.
-            If iRet.Length < 10 Then
-                DatePart = iRet.Split("/")
+            If sRet.Length < 10 Then
+                DatePart = sRet.Split("/")
 
                 If DatePart.Length = 3 Then
                     '年が4桁でない場合は補完
@@ -205,22 +202,19 @@ Public Class Calendar
                     If DatePart(2).Length < 2 Then
                         DatePart(2) = DatePart(2).PadLeft(2, "0")
                     End If
-                    iRet = DatePart(0) & "/" & DatePart(1) & "/" & DatePart(2)
+                    sRet = DatePart(0) & "/" & DatePart(1) & "/" & DatePart(2)
                 End If
             End If
 
-            Dim provider As System.Globalization.DateTimeFormatInfo = dateFormat
             Dim date1 As DateTime
             ' With the Japanese calendar set on the provider, "gg" matches the era name and "yy"
             ' the year within that era, and the parsed value is the Gregorian date.
-            If DateTime.TryParseExact(iRet, "ggyy/MM/dd", provider, Globalization.DateTimeStyles.None, date1) Then
+            If DateTime.TryParseExact(sRet, "ggyy/MM/dd", dateFormat, Globalization.DateTimeStyles.None, date1) Then
                 Return date1
             End If
 
         End If
 
-        ' For a Date? result this is an empty value, not Date.MinValue, so callers must check
-        ' HasValue.
         Return Nothing
 
     End Function
@@ -234,7 +228,6 @@ Public Class Calendar
     Public Shared Function ToFormatedDate(ByVal sTarget As String, ByVal dateDispKbn As Constant.DateDispKbn, Optional isWareki As Boolean = False) As String
 
         '変換可能な場合はフォーマットした文字列を返す
-        Dim result As Date = Nothing
         ' When set, the formatted result is cut to year and month after parsing.
         Dim isOnlyYM As Boolean = False
 
@@ -326,7 +319,7 @@ Public Class Calendar
             Return String.Empty
         Else
 
-            Dim iRet As String = sTarget
+            Dim sRet As String = sTarget
             Dim ci As New System.Globalization.CultureInfo("ja-JP", True)
             Dim jpCalendar As New System.Globalization.JapaneseCalendar
             Dim dateFormat As System.Globalization.DateTimeFormatInfo = ci.DateTimeFormat
@@ -344,64 +337,64 @@ Public Class Calendar
             Dim pinfo1 = tpinfo.GetProperty("EraNames", System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.NonPublic)
             ' GetProperty returns Nothing when the runtime has no non-public property of this
             ' name, and GetValue on it then throws a NullReferenceException.
-            Dim eraNames1 = CType(pinfo1.GetValue(dateFormat, Nothing), String()) ' 名前の配列
+            Dim eraNames = CType(pinfo1.GetValue(dateFormat, Nothing), String()) ' 名前の配列
             Dim pinfo2 = tpinfo.GetProperty("AbbreviatedEnglishEraNames", System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.NonPublic)
             ' The loops below use one index into both arrays, so abbreviation i is taken to stand
             ' for full name i.
-            Dim eraNames2 = CType(pinfo2.GetValue(dateFormat, Nothing), String()) ' 名前の配列
+            Dim abbrevEraNames = CType(pinfo2.GetValue(dateFormat, Nothing), String()) ' 名前の配列
 
             '和暦年が変換可能な書式の場合
-            If Text.RegularExpressions.Regex.IsMatch(iRet, "[" & String.Join("|", eraNames1) & "]") Then
-            ElseIf Text.RegularExpressions.Regex.IsMatch(iRet, "[" & String.Join("|", eraNames2).ToUpper & "]") Then
+            If Text.RegularExpressions.Regex.IsMatch(sRet, "[" & String.Join("|", eraNames) & "]") Then
+            ElseIf Text.RegularExpressions.Regex.IsMatch(sRet, "[" & String.Join("|", abbrevEraNames).ToUpper & "]") Then
                 ' Only the first abbreviation found is replaced; Replace changes every occurrence
                 ' of it in the string.
-                For i = 0 To eraNames2.Length - 1
-                    If iRet.Contains(eraNames2(i).ToUpper) = True Then
-                        iRet = iRet.Replace(eraNames2(i).ToUpper, eraNames1(i))
+                For i = 0 To abbrevEraNames.Length - 1
+                    If sRet.Contains(abbrevEraNames(i).ToUpper) = True Then
+                        sRet = sRet.Replace(abbrevEraNames(i).ToUpper, eraNames(i))
                         Exit For
                     End If
                 Next
-            ElseIf Text.RegularExpressions.Regex.IsMatch(iRet, "[" & String.Join("|", eraNames2).ToLower & "]") Then
-                For i = 0 To eraNames2.Length - 1
-                    If iRet.Contains(eraNames2(i).ToLower) = True Then
-                        iRet = iRet.Replace(eraNames2(i).ToLower, eraNames1(i))
+            ElseIf Text.RegularExpressions.Regex.IsMatch(sRet, "[" & String.Join("|", abbrevEraNames).ToLower & "]") Then
+                For i = 0 To abbrevEraNames.Length - 1
+                    If sRet.Contains(abbrevEraNames(i).ToLower) = True Then
+                        sRet = sRet.Replace(abbrevEraNames(i).ToLower, eraNames(i))
                         Exit For
                     End If
                 Next
             Else
                 ' No era name or abbreviation was found, so the last entry of the name list is put
                 ' in front of the input.
-                iRet = eraNames1(eraNames1.Length - 1) & iRet
+                sRet = eraNames(eraNames.Length - 1) & sRet
             End If
 
             '非常に簡易なもので「.」や「 」区切りが探せてしまう
-            For i = 0 To eraNames1.Length - 1
+            For i = 0 To eraNames.Length - 1
                 ' This must run before the separator replacements below. A dot or space right
                 ' after the era name is dropped, so "H 01/01/01", once the era is written out in
                 ' full, keeps three parts instead of gaining a leading "0" in the year.
-                If Text.RegularExpressions.Regex.IsMatch(iRet, eraNames1(i) & "{1}(\.|\s){1}") Then
-                    iRet = System.Text.RegularExpressions.Regex.Replace(iRet, eraNames1(i) & "{1}(\.|\s){1}", eraNames1(i))
+                If Text.RegularExpressions.Regex.IsMatch(sRet, eraNames(i) & "{1}(\.|\s){1}") Then
+                    sRet = System.Text.RegularExpressions.Regex.Replace(sRet, eraNames(i) & "{1}(\.|\s){1}", eraNames(i))
                     Exit For
                 End If
             Next
 
             '年月日をスラッシュへ置換
-            iRet = Text.RegularExpressions.Regex.Replace(iRet, "年|月", "/")
-            iRet = iRet.Replace("日", "")
-            iRet = iRet.Replace(".", "/")
-            iRet = iRet.Replace("-", "/")
-            iRet = iRet.Replace(" ", "0")
+            sRet = Text.RegularExpressions.Regex.Replace(sRet, "年|月", "/")
+            sRet = sRet.Replace("日", "")
+            sRet = sRet.Replace(".", "/")
+            sRet = sRet.Replace("-", "/")
+            sRet = sRet.Replace(" ", "0")
 
             'スラッシュが無ければ設定
-            If iRet.IndexOf("/") = -1 Then
-                If iRet.Length = 8 Then
-                    iRet = iRet.Substring(0, 4) + "/" + iRet.Substring(4, 2) + "/" + iRet.Substring(6, 2)
-                ElseIf iRet.Length = 6 Then
+            If sRet.IndexOf("/") = -1 Then
+                If sRet.Length = 8 Then
+                    sRet = sRet.Substring(0, 4) + "/" + sRet.Substring(4, 2) + "/" + sRet.Substring(6, 2)
+                ElseIf sRet.Length = 6 Then
                     ' Six characters here are a two-character era name, a two-digit year and a
                     ' two-digit month. "平成0112" becomes "平成01/12", a year and month.
-                    iRet = iRet.Substring(0, 4) + "/" + iRet.Substring(4, 2)
-                ElseIf iRet.Length = 5 Then
-                    iRet = iRet.Substring(0, 3) + "/" + iRet.Substring(3, 1) + "/" + iRet.Substring(4, 1)
+                    sRet = sRet.Substring(0, 4) + "/" + sRet.Substring(4, 2)
+                ElseIf sRet.Length = 5 Then
+                    sRet = sRet.Substring(0, 3) + "/" + sRet.Substring(3, 1) + "/" + sRet.Substring(4, 1)
                 End If
             End If
 
@@ -409,8 +402,8 @@ Public Class Calendar
 
             isOnlyYM = False
 
-            If iRet.Length < 10 Then
-                DatePart = iRet.Split("/")
+            If sRet.Length < 10 Then
+                DatePart = sRet.Split("/")
 
                 If DatePart.Length = 3 Then
                     '年が4桁でない場合は補完
@@ -434,7 +427,7 @@ Public Class Calendar
                             DatePart(2) = DatePart(2).PadLeft(2, "0")
                         End If
                     End If
-                    iRet = DatePart(0) & "/" & DatePart(1) & "/" & DatePart(2)
+                    sRet = DatePart(0) & "/" & DatePart(1) & "/" & DatePart(2)
                 ElseIf DatePart.Length = 2 Then
                     'YYYY/MM形式の場合
                     '年が4桁でない場合は補完
@@ -450,15 +443,14 @@ Public Class Calendar
                     isOnlyYM = True
                     ' Two parts are a year and month. Day 01 only lets the string parse and is cut
                     ' from the output.
-                    iRet = DatePart(0) & "/" & DatePart(1) & "/" & "01"
+                    sRet = DatePart(0) & "/" & DatePart(1) & "/" & "01"
                 End If
             End If
 
-            Dim provider As System.Globalization.DateTimeFormatInfo = dateFormat
             Dim date1 As DateTime
             ' With the Japanese calendar on the provider, "gg" matches the era name and "yy" the
             ' year in that era.
-            If DateTime.TryParseExact(iRet, "ggyy/MM/dd", provider, Globalization.DateTimeStyles.None, date1) Then
+            If DateTime.TryParseExact(sRet, "ggyy/MM/dd", dateFormat, Globalization.DateTimeStyles.None, date1) Then
                 Dim sDispDay As String = String.Empty
                 Select Case dateDispKbn
                     Case Constant.DateDispKbn.Wareki
@@ -476,7 +468,6 @@ Public Class Calendar
                 Return sDispDay
             End If
 
-            ' On failure this returns an empty string, not Nothing.
             Return String.Empty
 
         End If
