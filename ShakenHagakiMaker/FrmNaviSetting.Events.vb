@@ -91,7 +91,6 @@ Partial Public Class FrmNaviSetting
         ' メソッド 
         ' CustomStart を呼び出す場合 
         Dim args() As Object = Nothing
-        ' CustomStart is called with no arguments, and its result is converted to String.
         Dim r As String = CStr(t.InvokeMember("CustomStart", Reflection.BindingFlags.InvokeMethod, Nothing, obj, args))
 
     End Sub
@@ -107,43 +106,43 @@ Partial Public Class FrmNaviSetting
         Me.UpdateSetting()
 
         ' レポート制御クラスのインスタンス生成
-        Dim customer As New Report.ReportHagakiManager
+        Dim manager As New Report.ReportHagakiManager
 
         ' カスタムライブラリが使用可能な場合、レポート制御クラスにカスタムライブラリ名称設定
         If Setting.Ini.Instance.UseCustom Then
-            customer.CustomLibraryNm = Setting.Ini.Instance.CustomLibraryName
+            manager.CustomLibraryNm = Setting.Ini.Instance.CustomLibraryName
         End If
 
         ' フォームから直接設定情報を呼ぶとフォームのインスタンス生成前にStackOverflowが発生するのでここでセット
-        customer.ReportSetting = Setting.User.Instance.ReportSetting
+        manager.ReportSetting = Setting.User.Instance.ReportSetting
 
         ' テスト印刷設定でインスタンス生成
-        customer.HikaePrint = False
-        customer.TestPrint = True
+        manager.HikaePrint = False
+        manager.TestPrint = True
 
         ' 印刷対象を自社にする。
-        customer.Customer = Setting.User.Instance.Customer
+        manager.Customer = Setting.User.Instance.Customer
 
         ' ダミーデータを作成(印刷枚数分)
-        Dim drawDirectionNum As Integer
+        Dim faceCount As Integer
         ' One dummy record per face on the sheet: 2 for the pressure-sealed layouts, 4 for the
         ' normal ones. Any other value leaves the count at 0.
         Select Case Setting.User.Instance.Layout.DirectionKbn
             Case Constant.DirectionType.AcchakuTate, Constant.DirectionType.AcchakuYoko
                 ' 圧着ならば2面
-                drawDirectionNum = 2
+                faceCount = 2
             Case Constant.DirectionType.TsujoTate, Constant.DirectionType.TsujoYoko
                 '通常ならば4面
-                drawDirectionNum = 4
+                faceCount = 4
         End Select
 
-        customer.PrintData = DsReport.CreateDumyData(drawDirectionNum)
+        manager.PrintData = DsReport.CreateDumyData(faceCount)
 
         ' 初期値
-        customer.CurrentPrintDataIndex = 1
+        manager.CurrentPrintDataIndex = 1
 
         ' 印刷
-        customer.Print(Setting.User.Instance.Layout, True)
+        manager.Print(Setting.User.Instance.Layout, True)
 
     End Sub
 
@@ -418,13 +417,8 @@ Partial Public Class FrmNaviSetting
     ''' </summary>
     Private Sub cmdMsgDelete_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdMsgDelete.Click
 
-        ' Return Value
-        Dim retValue As DialogResult
-
         ' 確認メッセージ
-        retValue = MsgBox.ShowQuestion(MsgText.Default.WarningDelete)
-
-        If retValue <> Windows.Forms.DialogResult.Yes Then
+        If MsgBox.ShowQuestion(MsgText.Default.WarningDelete) <> Windows.Forms.DialogResult.Yes Then
             ' Noが選択された場合、処理中止
             Exit Sub
         End If

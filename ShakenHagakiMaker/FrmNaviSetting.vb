@@ -22,10 +22,6 @@ Partial Public Class FrmNaviSetting
 
 #End Region
 
-    ''' <summary>
-    ''' The controls declared below exist only after InitializeComponent runs, so any setup that
-    ''' touches them must come after this call.
-    ''' </summary>
     <System.Diagnostics.DebuggerNonUserCode()> _
     Public Sub New()
         InitializeComponent()
@@ -36,18 +32,11 @@ Partial Public Class FrmNaviSetting
     'フォームがコンポーネントの一覧をクリーンアップするために dispose をオーバーライドします。
     <System.Diagnostics.DebuggerNonUserCode()> _
     Protected Overrides Sub Dispose(ByVal disposing As Boolean)
-        ' Try/Finally makes the base Dispose run even if releasing the components throws, so the
-        ' form's own handle and controls are still freed.
         Try
-            ' Managed components are released only on an explicit Dispose (disposing = True), not
-            ' from the finalizer. components stays Nothing when the designer created nothing that
-            ' needs the container, and the check guards that case.
             If disposing AndAlso components IsNot Nothing Then
                 components.Dispose()
             End If
         Finally
-            ' This runs last, after the components, so the base form tears down its controls only
-            ' once this form's own resources are gone.
             MyBase.Dispose(disposing)
         End Try
     End Sub

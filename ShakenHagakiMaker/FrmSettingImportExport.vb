@@ -38,7 +38,7 @@ Public Class FrmSettingImportExport
         ' Export writes the settings and messages currently held in memory, not a copy of the
         ' files on disk. The import branch never sets DialogResult because it ends in a restart.
         If Me.rdoExport.Checked Then
-            Dim dir As String
+            Dim filePath As String
             Using svd As New SaveFileDialog
                 svd.Filter = "xmlファイル(*.xml)|*.xml"
                 svd.FileName = My.Application.Info.Title & "設定情報"
@@ -46,13 +46,13 @@ Public Class FrmSettingImportExport
                 If svd.ShowDialog <> DialogResult.OK Then
                     Exit Sub
                 End If
-                dir = svd.FileName
+                filePath = svd.FileName
             End Using
 
             Dim sfio As New Setting.SettingFileIo
             sfio.user = Setting.User.Instance
             sfio.KirikaeMessage = ShakenHagakiMaker.KirikaeMessage.Instance
-            sfio.Save(dir)
+            sfio.Save(filePath)
 
             MsgBox.ShowInfomation(MsgText.Default.OkExport)
             Me.DialogResult = Windows.Forms.DialogResult.OK
@@ -63,18 +63,18 @@ Public Class FrmSettingImportExport
                 Exit Sub
             End If
 
-            Dim dir As String
-            Using osd As New OpenFileDialog()
-                osd.Filter = "xmlファイル(*.xml)|*.xml"
-                If osd.ShowDialog <> DialogResult.OK Then
+            Dim filePath As String
+            Using ofd As New OpenFileDialog()
+                ofd.Filter = "xmlファイル(*.xml)|*.xml"
+                If ofd.ShowDialog <> DialogResult.OK Then
                     Exit Sub
                 End If
-                dir = osd.FileName
+                filePath = ofd.FileName
             End Using
 
             Dim sfio As SettingFileIo
             Try
-                sfio = SettingFileIo.Load(dir)
+                sfio = SettingFileIo.Load(filePath)
             Catch ex As InvalidOperationException
                 MsgBox.ShowExclamation(MsgText.Default.ErrImport)
                 Exit Sub

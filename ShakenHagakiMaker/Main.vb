@@ -12,7 +12,7 @@ Public Class Main
         Dim isCreatedNew As Boolean
         ' The named mutex is owned on creation. isCreatedNew is False when another process already
         ' holds it, so a second start shows an error and exits.
-        Dim m As New System.Threading.Mutex(True, Application.ProductName, isCreatedNew)
+        Dim mutex As New System.Threading.Mutex(True, Application.ProductName, isCreatedNew)
         If Not isCreatedNew Then
             MsgBox.ShowErr("多重起動はできません。")
             Exit Sub
@@ -42,7 +42,6 @@ Public Class Main
 
         Dim isJump As Boolean
         Using frmLgn As New FrmLogin()
-            ' Any result other than OK ends the program without opening the menu.
             If frmLgn.ShowDialog <> DialogResult.OK Then
                 Exit Sub
             End If
@@ -53,7 +52,7 @@ Public Class Main
         Dim isManu As Boolean = args.Length > 0 AndAlso args(0) = "-manu"
         Application.Run(New FrmMenu(isJump, isManu))
 
-        m.ReleaseMutex()
+        mutex.ReleaseMutex()
     End Sub
 
     ''' <summary>

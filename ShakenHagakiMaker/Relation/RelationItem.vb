@@ -211,7 +211,6 @@ Namespace Relation
         Public Shared Operator =(ByVal left As RelationItem, _
                                          ByVal right As RelationItem) As Boolean
             If left Is Nothing OrElse right Is Nothing Then
-                ' Two Nothing references are equal. Nothing against an instance is not.
                 Return left Is Nothing And right Is Nothing
             End If
             ' Unlike Equals, this operator does not check the runtime type.

@@ -31,9 +31,6 @@ Namespace Report
             None = 0
             Atena = 1
             Naiyo = 2
-            ''' <summary>
-            ''' Both has the value of Atena plus Naiyo (1 + 2 = 3).
-            ''' </summary>
             Both = 3
         End Enum
 

@@ -20,8 +20,8 @@ Public Class Ini
     ''' Keys are matched including their brackets.
     ''' </summary>
     Public Shared Sub Load()
-        Dim KeyValue As Dictionary(Of String, String) = New Dictionary(Of String, String)
-        Dim key_BasicUserAuto As String
+        Dim KeyValue As Dictionary(Of String, String)
+        Dim key As String
 
 
         '設定ファイルの読込み (フォルダにおいていないとエラー)
@@ -31,13 +31,13 @@ Public Class Ini
         ' partly filled one.
         _Instance = New Ini
         '[UseCustom]取得
-        key_BasicUserAuto = "[UseCustom]"
-        If Not (KeyValue.ContainsKey(key_BasicUserAuto)) Then
-            Throw New FormatException(String.Format("{0}ファイルに{1}が設定されていません。", IniFileName, key_BasicUserAuto))
+        key = "[UseCustom]"
+        If Not (KeyValue.ContainsKey(key)) Then
+            Throw New FormatException(String.Format("{0}ファイルに{1}が設定されていません。", IniFileName, key))
         Else
             ' Only the exact text "1" turns UseCustom on. Any other value, such as "true", turns
             ' it off.
-            If KeyValue.Item(key_BasicUserAuto).ToString = "1" Then
+            If KeyValue.Item(key) = "1" Then
                 _Instance._UseCustom = True
 
             Else
@@ -45,11 +45,11 @@ Public Class Ini
             End If
         End If
 
-        key_BasicUserAuto = "[CustomLibraryName]"
-        If Not (KeyValue.ContainsKey(key_BasicUserAuto)) Then
-            Throw New FormatException(String.Format("{0}ファイルに{1}が設定されていません。", IniFileName, key_BasicUserAuto))
+        key = "[CustomLibraryName]"
+        If Not (KeyValue.ContainsKey(key)) Then
+            Throw New FormatException(String.Format("{0}ファイルに{1}が設定されていません。", IniFileName, key))
         Else
-            _Instance._CustomLibraryName = KeyValue.Item(key_BasicUserAuto).ToString
+            _Instance._CustomLibraryName = KeyValue.Item(key)
         End If
 
     End Sub

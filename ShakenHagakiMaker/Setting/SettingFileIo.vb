@@ -55,13 +55,10 @@ Public Class SettingFileIo
                 Dim xsl As New XmlSerializer(GetType(SettingFileIo))
 
                 'デシリアライズし、読み込む
-                Dim data As Object
                 ' Malformed or mismatched XML raises InvalidOperationException, which is left to
                 ' the caller.
-                data = xsl.Deserialize(xtr)
                 'ユーザの内容を反映
-                Dim setting As SettingFileIo = CType(data, SettingFileIo)
-                Return setting
+                Return CType(xsl.Deserialize(xtr), SettingFileIo)
             Finally
                 xtr.Close()
             End Try

@@ -76,12 +76,10 @@ Public Class User
                 Dim xsl As New XmlSerializer(GetType(User))
 
                 'デシリアライズし、読み込む
-                Dim data As Object
                 ' Any exception is swallowed and the previous Instance is kept, so a damaged file
                 ' silently falls back to defaults.
-                data = xsl.Deserialize(xtr)
                 'ユーザの内容を反映
-                User._Instance = data
+                User._Instance = CType(xsl.Deserialize(xtr), User)
 
             Catch ex As Exception
                 'エラーが起こった場合は設定をロードしない
@@ -306,7 +304,7 @@ Public Class User
 
         ' Checks every mapping before building any row, and -1 means unmapped. A column index past
         ' the last column stops the whole run, not just one row.
-        For i = 0 To Me._RelationTok.ToArray.Length - 1
+        For i = 0 To Me._RelationTok.Count - 1
             If (Me._RelationTok(i).SelectField > -1) AndAlso _
             (Me._RelationTok(i).SelectField > tblSource.Columns.Count - 1) Then
                 '指定された列が存在しない場合エラー

@@ -25,13 +25,12 @@ Public Class UserLogin
     ''' <remarks></remarks>
     Public Shared Sub Save()
         'XMLファイルの書き込み
-        Using xtw As New IO.FileStream(XMLPATH, IO.FileMode.Create, IO.FileAccess.Write)
+        Using stream As New IO.FileStream(XMLPATH, IO.FileMode.Create, IO.FileAccess.Write)
             'シリアル化し、XMLファイルに保存する
             Dim xsl As New Xml.Serialization.XmlSerializer(GetType(UserLogin))
-            ' FileMode.Create truncates any existing file before writing.
-            xsl.Serialize(xtw, Instance)
+            xsl.Serialize(stream, Instance)
 
-            xtw.Close()
+            stream.Close()
         End Using
     End Sub
 
@@ -41,24 +40,22 @@ Public Class UserLogin
             Return
         End If
 
-        Using xtr As New IO.FileStream(XMLPATH, IO.FileMode.Open, IO.FileAccess.Read)
+        Using stream As New IO.FileStream(XMLPATH, IO.FileMode.Open, IO.FileAccess.Read)
             Try
                 'シリアル化されたユーザー情報読み込み
                 Dim xsl As New Xml.Serialization.XmlSerializer(GetType(UserLogin))
 
                 'デシリアライズし、読み込む
-                Dim data As Object
                 ' Only InvalidOperationException, the serializer's error for bad XML, is caught,
                 ' and other exceptions reach the caller. On failure the previous Instance stays.
-                data = xsl.Deserialize(xtr)
                 'ユーザの内容を反映
-                _Instance = data
+                _Instance = CType(xsl.Deserialize(stream), UserLogin)
 
             Catch ex As InvalidOperationException
                 'エラーが起こった場合ログイン情報は記憶しない
 
             Finally
-                xtr.Close()
+                stream.Close()
             End Try
         End Using
     End Sub
@@ -111,8 +108,7 @@ Public Class UserLogin
         Set(ByVal value As String)
             ' Encrypts with the same key the getter decrypts with, so the field never holds the
             ' plain text.
-            value = LibCommon.Tool.Cryptography.Encrypt(value, AppConfig.PswdEncKey_Setting)
-            Me._LoginPassword = value
+            Me._LoginPassword = LibCommon.Tool.Cryptography.Encrypt(value, AppConfig.PswdEncKey_Setting)
         End Set
     End Property
 End Class
