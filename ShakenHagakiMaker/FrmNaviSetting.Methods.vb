@@ -160,8 +160,10 @@ Partial Public Class FrmNaviSetting
             ilNaiyoTemplate.Images.Clear()
             ' Image.FromFile throws if the thumbnail is missing or is not a readable image, so
             ' loading this step depends on the template files being present.
-            ilNaiyoTemplate.Images.Add(Image.FromFile(System.IO.Path.Combine(LibCommon.Constant.TemplateDesign.DIR, item.Thumbnail)))
-            picNaiyoTemplate.Image = ilNaiyoTemplate.Images(0)
+            Using thumbnail As Image = Image.FromFile(System.IO.Path.Combine(LibCommon.Constant.TemplateDesign.DIR, item.Thumbnail))
+                ilNaiyoTemplate.Images.Add(thumbnail)
+                picNaiyoTemplate.Image = ilNaiyoTemplate.Images(0)
+            End Using
 
             lstMsgNm.SelectedIndex = -1
             txtBottomMsg.Text = String.Empty
