@@ -56,7 +56,7 @@ Public Class CsvFile
                 fields.Add(field.ToString)
                 field.Clear()
             ElseIf ch = vbCr Then
-                If reader.Peek = 10 Then reader.Read()
+                If reader.Peek = AscW(vbLf) Then reader.Read()
                 Exit Do
             ElseIf ch = vbLf Then
                 Exit Do
